@@ -54,7 +54,7 @@ Friend Class FrmRsSelect
     Private Sub cmdend_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdend.Click
 
         ModFvmE8.MYINTERVAL = txtvmtime.Text
-        FVM_RSComPro2012.FrmFVM80AMain.LabInt.Text = ModFvmE8.MYINTERVAL
+        FVM_RSComPro2012.FrmFVM80AMain.IntervalLabel.Text = ModFvmE8.MYINTERVAL
 
         ModFvmE8.MYSOKUKAISU = txtvmnum.Text
         FVM_RSComPro2012.FrmFVM80AMain.LabNumTim.Text = ModFvmE8.MYSOKUKAISU
