@@ -270,11 +270,10 @@ Module ModFvmE8
         Startset = My.Settings.Startset
         BaudRate = My.Settings.BaudRate
 
-        ' Startset 0 marks a first run, so the save folder defaults to UserAppDataPath. The new
-        ' Startset of 1 reaches storage only when MDIExit saves.
+        ' Startset 0 marks a first run, so the save folder defaults to UserAppDataPath. Startset
+        ' stays 0 for Load to show the welcome dialog, whose Close sets it to 1 for MDIExit to save.
         If Startset = 0 Then
             RenPathCurent = Application.UserAppDataPath
-            Startset = 1
         End If
     End Sub
 
