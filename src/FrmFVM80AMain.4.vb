@@ -207,7 +207,7 @@ Partial Public Class FrmFVM80AMain
 
                 ' Error replies are shown but neither stored nor averaged, and num01 does not
                 ' advance. Polling therefore goes on until MYSOKUKAISU valid readings are stored.
-                If DatVis = "ER-01" Or DatVis = "ER-02" Or DatVis = "ER-05" Or DatVis = "ER-06" Or DatVis = "ER-1" Or DatVis = "ER-2" Or DatVis = "ER-3" Or DatVis = "ERR01" Or DatVis = "ERR02" Or DatVis = "ERR05" Or DatVis = "ERR06" Or DatVis = "ERR08" Or DatVis = "ERR09" Or DatVis = "E001" Then
+                If DatVis = "ER-01" Or DatVis = "ER-02" Or DatVis = "ER-05" Or DatVis = "ER-06" Or DatVis = "ER-1" Or DatVis = "ER-2" Or DatVis = "ER-3" Or DatVis = "ERR01" Or DatVis = "ERR02" Or DatVis = "ERR05" Or DatVis = "ERR06" Or DatVis = "ERR08" Or DatVis = "ERR09" Or DatVis = "ERR03" Or DatVis = "ERR04" Or DatVis = "E001" Or DatVis = "E002" Or DatVis = "E003" Or DatVis = "E004" Or DatVis = "E005" Or DatVis = "E006" Or DatVis = "E008" Or DatVis = "E009" Then
 
                     LabVisco.Text = DatVis
                     LabTemp.Text = DatTemp

@@ -525,10 +525,11 @@ Module ModFvmE8
             Case 3
                 DatTemp = ""
                 TempUNIT = ""
-                ' The unit text comes from chars 10-14 of the reply; anything other than mPa･s is
-                ' shown as " Pa･s". This model gives no temperature, so DatTemp stays empty.
+                ' The unit text comes from chars 10-14 of the reply; anything other than mPa･s, or
+                ' mPa?s as the port decodes it, is shown as " Pa･s". This model gives no
+                ' temperature, so DatTemp stays empty.
                 ViscoUNIT = Mid(ComBuffer, 10, 5)
-                If ViscoUNIT = "mPa･s" Then
+                If ViscoUNIT = "mPa･s" Or ViscoUNIT = "mPa?s" Then
                     ViscoUNIT = "mPa･s"
                     FrmFVM80AMain.Label1_0.Text = ViscoUNIT
                 Else
@@ -618,7 +619,7 @@ Module ModFvmE8
                 ' Fields here are six characters with a leading space, and the codes are compared
                 ' including that space.
                 If Mid(ComBuffer, 4, 6) = " ER-05" Then
-                    DatVis = " ER-05"
+                    DatVis = "ER-05"
                     DatTemp = ""
                     ViscoUNIT = ""
                     TempUNIT = ""
@@ -629,7 +630,7 @@ Module ModFvmE8
                     TempUNIT = ""
                 Else
                     If Mid(ComBuffer, 4, 6) = " ER-01" Then
-                        DatVis = " ER-01"
+                        DatVis = "ER-01"
                         ViscoUNIT = ""
                     ElseIf Mid(ComBuffer, 4, 6) = " ER-02" Then
                         DatVis = "ER-02"
