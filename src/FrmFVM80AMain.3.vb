@@ -382,6 +382,34 @@ Partial Public Class FrmFVM80AMain
             Windows.Forms.MessageBox.Show(ex.Message)
         End Try
     End Sub
+    ''' <summary>
+    ''' Reads a file written by hozon back into FVMdat and the grid: the name and interval line,
+    ''' then one reading a line, with four fields for ContType 3 and six for the others.
+    ''' </summary>
+    Public Sub mnuFileOpen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuFileOpen.Click
+        Dim Head As String = ""
+        Dim Col As Integer
+        If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
+        Try
+            Dim FileNumber As Short = FreeFile()
+            FileOpen(FileNumber, OpenFileDialog1.FileName, OpenMode.Input)
+            Input(FileNumber, Head)
+            Input(FileNumber, Head)
+            Input(FileNumber, Head)
+            DataGridView1.Rows.Clear()
+            num01 = 0
+            Do Until EOF(FileNumber)
+                num01 += 1
+                For Each Col In If(ContType = 3, New Integer() {1, 2, 5, 6}, New Integer() {1, 2, 3, 4, 5, 6})
+                    Input(FileNumber, FVMdat(num01, Col))
+                Next
+                DataGridView()
+            Loop
+            FileClose(FileNumber)
+        Catch ex As Exception
+            Windows.Forms.MessageBox.Show(ex.Message)
+        End Try
+    End Sub
     Public Sub mnuHelpAbout_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuHelpAbout.Click
         frmAbout.ShowDialog()
     End Sub
