@@ -137,12 +137,19 @@ Partial Public Class FrmFVM80AMain
                 Try
                     ' ReadTo blocks until a carriage return arrives and throws if the port is
                     ' closed or a read timeout expires. On that first failure the ENQ is sent once
-                    ' more and the read is retried one time; a second failure shows an error and
-                    ' ends the run.
+                    ' more and the read is retried one time; a failed resend or a second failure
+                    ' shows an error and ends the run.
                     ComBuffer = SerialPort1.ReadTo(vbCr)     'データをRead
                 Catch ex As Exception
                     If SerialPort1.IsOpen = False Then ComPortSet()
-                    SerialPort1.Write(RsChra)   'もう一回ENQを送る
+                    Try
+                        SerialPort1.Write(RsChra)   'もう一回ENQを送る
+                    Catch ex2 As Exception
+                        strMsg = "The date cannot transmit"
+                        MsgBox(strMsg, MsgBoxStyle.OkOnly, "Error")
+                        SokuEndSw()
+                        Exit Sub
+                    End Try
                     Timer4.Enabled = True
                     TmFlg = 1
                     Do
@@ -239,7 +246,14 @@ Partial Public Class FrmFVM80AMain
                 ComBuffer = SerialPort1.ReadTo(vbCr)     'データをRead
             Catch ex As Exception
                 If SerialPort1.IsOpen = False Then ComPortSet()
-                SerialPort1.Write(RsChra)   'もう一回ENQを送る
+                Try
+                    SerialPort1.Write(RsChra)   'もう一回ENQを送る
+                Catch ex2 As Exception
+                    strMsg = "The date cannot transmit"
+                    MsgBox(strMsg, MsgBoxStyle.OkOnly, "Error")
+                    SokuEndSw()
+                    Exit Sub
+                End Try
                 Timer4.Enabled = True
                 TmFlg = 1
                 Do

@@ -53,7 +53,8 @@ Partial Public Class FrmFVM80AMain
 
         Try
             ' Waits for a carriage return, which is not included in ComBuffer. On failure the
-            ' command is sent once more with the same wait, and a second failure skips this poll.
+            ' command is sent once more with the same wait, and a failed resend or a second failure
+            ' skips this poll.
             ComBuffer = SerialPort1.ReadTo(vbCr)
         Catch ex As Exception
             If SerialPort1.IsOpen = False Then
@@ -61,7 +62,12 @@ Partial Public Class FrmFVM80AMain
             End If
 
             ComBuffer = ""
-            SerialPort1.Write(RsChra)
+            Try
+                SerialPort1.Write(RsChra)
+            Catch ex2 As Exception
+                Timer1.Start()
+                Exit Sub
+            End Try
 
 
             Timer4.Enabled = True

@@ -101,6 +101,28 @@ Public Class MeasureTests
     End Sub
 
     <Fact>
+    Public Sub StopWhileWaitingForAnUnpluggedMeterEndsTheRun()
+        OnUiThread(Sub()
+                       Using Meter As New StandInMeter(10, Fvm80a("123.4", "25.3"))
+                           ShowMain(Sub(Saved) Saved.RsPort1 = 10)
+                           Main.PortSetB.PerformClick()
+                           Main.StartB.PerformClick()
+                           Dim Unplug As EventHandler = Nothing
+                           Unplug = Sub()
+                                        RemoveHandler Main.Timer4.Tick, Unplug
+                                        Meter.Dispose()
+                                        Main.StopB.PerformClick()
+                                    End Sub
+                           AddHandler Main.Timer4.Tick, Unplug
+                           Answer(DialogResult.OK)
+                           PumpUntil(Function() Answered.Count = 1 AndAlso Not Main.Timer1.Enabled)
+                           Assert.Equal("Stop  measurement", Main.StatusBar1_Panel1.Text)
+                           Assert.True(Main.PortSetB.Enabled)
+                       End Using
+                   End Sub)
+    End Sub
+
+    <Fact>
     Public Sub MovingAverageAveragesAndLeavesErrorsOut()
         OnUiThread(Sub()
                        Using Meter As New StandInMeter(15, "V1  10.0 20.0", "V1  20.0 22.0", "V1  30.0 24.0", "V1 ERR03", "V1 45.55 26.5")
