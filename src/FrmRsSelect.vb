@@ -186,7 +186,7 @@ Friend Class FrmRsSelect
 
     End Sub
 
-    Private Sub UpDownAve_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpDownAve.Click
+    Private Sub UpDownAve_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpDownAve.Click, UpDownAve.Validated
 
 
         ' Moving average needs at least ten times the average number of readings, so the count is

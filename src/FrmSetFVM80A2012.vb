@@ -107,10 +107,15 @@ Friend Class FrmSetFVM80A2012
             FrmFVM80AMain.LabTemp.Visible = True
             FrmFVM80AMain.Label8.Visible = True
         ElseIf RadioButton3.Checked Then
+            ' The FVM80A-EX8 has channels 1 to 8 only, so another channel keeps the dialog open.
+            If NumericUpDown1.Value < 1 Or NumericUpDown1.Value > 8 Then
+                MsgBox("Choose a channel from 1 to 8.", MsgBoxStyle.OkOnly, "Error")
+                Exit Sub
+            End If
             ContType = 2
             RSch = NumericUpDown1.Value
             FrmFVM80AMain.LabTYPE.Text = "FVM80A-EX8 " & RSch & "CH"
-            ' Only channels 1 to 8 set RsChra. For 0 or 9 to 99, RsChra keeps its previous value.
+            ' Each of channels 1 to 8 has its own RsChra.
             Select Case RSch
                 Case 1
                     RsChra = "1" & vbCr

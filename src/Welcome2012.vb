@@ -100,12 +100,16 @@ Friend Class Welcome2012
             FrmFVM80AMain.LabTemp.Visible = True
             FrmFVM80AMain.Label8.Visible = True
         ElseIf RadioButton3.Checked = True Then
+            ' The FVM80A-EX8 has channels 1 to 8 only, so another channel keeps the dialog open.
+            If NumericUpDown1.Value < 1 Or NumericUpDown1.Value > 8 Then
+                MsgBox("Choose a channel from 1 to 8.", MsgBoxStyle.OkOnly, "Error")
+                Exit Sub
+            End If
             ContType = 2
             RSch = NumericUpDown1.Value
             ' Channel 3 shows "FVM80A-EX8 3CH".
             FrmFVM80AMain.LabTYPE.Text = "FVM80A-EX8" & " " & RSch & "CH"
-            ' Only channels 1 to 8 get a command here. For 0 or 9 to 99, RsChra keeps whatever
-            ' value it held before this click.
+            ' Each of channels 1 to 8 gets its own command here.
             Select Case RSch
                 Case 1
                     RsChra = "1" & Chr(13)

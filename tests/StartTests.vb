@@ -59,6 +59,30 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub ControllerDialogKeepsAnEightChannelTypeToChannelsOneToEight()
+        OnUiThread(Sub()
+                       ShowMain()
+                       OnDialogs(Sub(D)
+                                     Dim S = CType(D, FrmSetFVM80A2012)
+                                     S.RadioButton3.PerformClick()
+                                     S.NumericUpDown1.Value = 9
+                                     S.BeginInvoke(New MethodInvoker(AddressOf S.Cmdset1.PerformClick))
+                                 End Sub,
+                                 Sub(D) D.DialogResult = DialogResult.OK,
+                                 Sub(D)
+                                     Dim S = CType(D, FrmSetFVM80A2012)
+                                     S.NumericUpDown1.Value = 8
+                                     S.Cmdset1.PerformClick()
+                                 End Sub)
+                       Main.mnuSetChanel.PerformClick()
+                       Assert.Equal(3, Answered.Count)
+                       Assert.Equal("Error", Answered(1))
+                       Assert.Equal("8" & vbCr, ModFvmE8.RsChra)
+                       Assert.Equal("FVM80A-EX8 8CH", Main.LabTYPE.Text)
+                   End Sub)
+    End Sub
+
+    <Fact>
     Public Sub MeasurementConditionDialogCloseSetsMethodAndInterval()
         OnUiThread(Sub()
                        ShowMain()
@@ -80,20 +104,28 @@ Public Class StartTests
                    End Sub)
     End Sub
 
-    <Fact>
-    Public Sub MovingAverageConditionRaisesTheCountToTenAverages()
+    <Theory>
+    <InlineData(False)>
+    <InlineData(True)>
+    Public Sub MovingAverageConditionRaisesTheCountToTenAverages(ByVal Typed As Boolean)
         OnUiThread(Sub()
                        ShowMain()
                        OnDialogs(Sub(D)
                                      Dim R = CType(D, FrmRsSelect)
                                      R.optsoku_1.Checked = True
-                                     R.UpDownAve.Value = 5
-                                     ClickOn(R.UpDownAve)
+                                     If Typed Then
+                                         R.UpDownAve.Focus()
+                                         R.UpDownAve.Text = "15"
+                                         R.cmdend.Focus()
+                                     Else
+                                         R.UpDownAve.Value = 15
+                                         ClickOn(R.UpDownAve)
+                                     End If
                                      R.cmdend.PerformClick()
                                  End Sub)
                        Main.mnuInterval.PerformClick()
-                       Assert.Equal(100, CInt(ModFvmE8.MYSOKUKAISU))
-                       Assert.Equal("Average number 5", Main.Labinfo.Text)
+                       Assert.Equal(150, CInt(ModFvmE8.MYSOKUKAISU))
+                       Assert.Equal("Average number 15", Main.Labinfo.Text)
                    End Sub)
     End Sub
 
