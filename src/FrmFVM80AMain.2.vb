@@ -12,7 +12,7 @@ Partial Public Class FrmFVM80AMain
     ''' </summary>
     Private Sub FrmFVM80AMain_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
-        KeisokuDate = Now
+        KeisokuDate = Now.ToString("yyyy/MM/dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
         RenPathCurent = My.Application.Info.DirectoryPath
 
         Temptype = 0
@@ -116,9 +116,8 @@ Partial Public Class FrmFVM80AMain
         If ContType = 0 Then
             RsChra = "*" & vbCr
             LabTYPE.Text = "FVM80A"
-            ' Relies on KeisokuDate converting to text shaped like "yyyy/MM/dd ...". Characters
-            ' 1-4, 6-7 and 9-10 then give "FVMyyyyMMdd". Any other date format in the current
-            ' culture yields a different name.
+            ' KeisokuDate is shaped "yyyy/MM/dd ..." whatever the culture. Characters 1-4, 6-7 and
+            ' 9-10 then give "FVMyyyyMMdd".
             NewdateFile = "FVM" & Mid$(KeisokuDate, 1, 4) & Mid$(KeisokuDate, 6, 2) & Mid$(KeisokuDate, 9, 2)
             datafile = NewdateFile & ".csv"
             Rensavefile = NewdateFile

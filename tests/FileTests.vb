@@ -16,11 +16,14 @@ Public Class FileTests
         Return Lines.Select(Function(L) L.Split(","c)(4).Trim(""""c)).ToArray()
     End Function
 
-    <Fact>
-    Public Sub SaveWritesTheDatedFile()
+    <Theory>
+    <InlineData("ja-JP")>
+    <InlineData("en-US")>
+    Public Sub SaveWritesTheDatedFile(ByVal Culture As String)
         Dim Dated = "FVM" & Date.Now.ToString("yyyyMMdd") & ".csv"
         File.Delete(Dated)
         OnUiThread(Sub()
+                       Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(Culture)
                        Run(31, 2)
                        Answer(DialogResult.Yes)
                        Main.mnuFileSave2.PerformClick()
