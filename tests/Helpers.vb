@@ -4,7 +4,7 @@
 
 Module Helpers
 
-    ''' <summary>The default instance of the main window, as ModFVME8 and the dialogs reach it.</summary>
+    ''' <summary>The default instance of the main window, as ModFvmE8 and the dialogs reach it.</summary>
     ReadOnly Property Main As FrmFVM80AMain
         Get
             Return FVM_RSComPro2012.My.MyProject.Forms.FrmFVM80AMain

@@ -1,7 +1,7 @@
 Namespace My
 
     ''' <summary>
-    ''' Starts the program on the default instance of FrmFVM80AMain, the one that ModFVME8 and the
+    ''' Starts the program on the default instance of FrmFVM80AMain, the one that ModFvmE8 and the
     ''' dialogs reach as FrmFVM80AMain.
     ''' </summary>
     Partial Friend Class MyApplication
