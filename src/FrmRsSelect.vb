@@ -7,7 +7,7 @@ Imports System
 Imports System.Windows.Forms
 Friend Class FrmRsSelect
     Inherits System.Windows.Forms.Form
-    Private Sub FrmRsSelect2_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmRsSelect_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
         txtfname.Text = ModFvmE8.Rensavefile
 

@@ -8,7 +8,7 @@ Friend Class FrmSetFVM80A2012
 
 	'TYPE を選択し、RS232COM の Settingup に使用されます。
 
-    Private Sub FrmSetFVM80A_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmSetFVM80A2012_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         ' Welcome2012 is shown only before the first commit, because Cmdset1 sets Startset to 1.
         If Startset = 0 Then Welcome2012.Show()
         '簡易設定ボタンは、起動時に、初期設定します。
@@ -229,17 +229,17 @@ Friend Class FrmSetFVM80A2012
     ''' This is wired to Click, not ValueChanged, so a typed value only reaches RSch when Cmdset1 is
     ''' pressed.
     ''' </summary>
-    Private Sub NumericUpDown1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown1.Click
+    Private Sub NumericUpDown1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown1.Click
         RSch = NumericUpDown1.Value
     End Sub
 
-    Private Sub BtnUnitM_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUnitM.Click
+    Private Sub BtnUnitM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUnitM.Click
         VunitType = 0
         ViscoUNIT = "mPa･s"
         FrmFVM80AMain.Label1_0.Text = "mPa･s"
     End Sub
 
-    Private Sub BtnUnitP_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUnitP.Click
+    Private Sub BtnUnitP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUnitP.Click
         VunitType = 1
         ViscoUNIT = "Pa･s"
         FrmFVM80AMain.Label1_0.Text = "Pa･s"
@@ -249,7 +249,7 @@ Friend Class FrmSetFVM80A2012
     ''' Types 0 to 4 run at 9600 with RTS/CTS handshake and RTS raised. Checking RadioButton8 also
     ''' fires its CheckedChanged handler.
     ''' </summary>
-    Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.Click
+    Private Sub RadioButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.Click
         GroupBox2.Enabled = False
         GroupBox3.Enabled = False
         GroupBox4.Enabled = False
@@ -260,7 +260,7 @@ Friend Class FrmSetFVM80A2012
         RadioButton8.Checked = True
     End Sub
 
-	Private Sub RadioButton2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton2.Click
+	Private Sub RadioButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton2.Click
 		GroupBox2.Enabled = False
         GroupBox3.Enabled = True
         GroupBox4.Enabled = False
@@ -270,7 +270,7 @@ Friend Class FrmSetFVM80A2012
         RadioButton8.Checked = True
     End Sub
 
-    Private Sub RadioButton3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton3.Click
+    Private Sub RadioButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton3.Click
         GroupBox2.Enabled = True
         GroupBox3.Enabled = True
         GroupBox4.Enabled = False
@@ -280,7 +280,7 @@ Friend Class FrmSetFVM80A2012
         RadioButton8.Checked = True
     End Sub
 
-    Private Sub RadioButton4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton4.Click
+    Private Sub RadioButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton4.Click
         GroupBox2.Enabled = False
         GroupBox3.Enabled = False
         GroupBox4.Enabled = False
@@ -290,7 +290,7 @@ Friend Class FrmSetFVM80A2012
         RadioButton8.Checked = True
     End Sub
 
-    Private Sub RadioButton5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton5.Click
+    Private Sub RadioButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton5.Click
         GroupBox2.Enabled = False
         GroupBox3.Enabled = False
         GroupBox4.Enabled = False
@@ -304,7 +304,7 @@ Friend Class FrmSetFVM80A2012
     ''' Types 5 and 6 turn the handshake off and lower RTS. The port rate comes from the stored
     ''' BaudRate, which the baud buttons keep updated.
     ''' </summary>
-    Private Sub RadioButton6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton6.Click
+    Private Sub RadioButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton6.Click
         GroupBox2.Enabled = False
         GroupBox3.Enabled = True
         GroupBox4.Enabled = True
@@ -319,7 +319,7 @@ Friend Class FrmSetFVM80A2012
 
     End Sub
 
-    Private Sub RadioButton7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton7.Click
+    Private Sub RadioButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton7.Click
         GroupBox2.Enabled = True
         GroupBox3.Enabled = True
         GroupBox4.Enabled = True
@@ -333,7 +333,7 @@ Friend Class FrmSetFVM80A2012
         End If
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.Click
+    Private Sub CheckBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.Click
 
         If CheckBox1.Checked = True Then
             Openset = 1
@@ -346,7 +346,7 @@ Friend Class FrmSetFVM80A2012
     ''' <summary>
     ''' This is wired to Click, so a typed port number is picked up only by Cmdset1.
     ''' </summary>
-    Private Sub NumericUpDown2_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown2.Click
+    Private Sub NumericUpDown2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown2.Click
         RsPort1 = NumericUpDown2.Text
         'ポート番号設定
         PortName = "COM" & NumericUpDown2.Text

@@ -6,7 +6,7 @@ Imports Microsoft.VisualBasic.Compatibility
 Friend Class Welcome2012
 	 Inherits System.Windows.Forms.Form
 	
-	Private Sub Welcome2010_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+	Private Sub Welcome2012_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		
         NumericUpDown2.Text = RsPort1
 		
@@ -224,17 +224,17 @@ Friend Class Welcome2012
     ''' This is wired to Click, not ValueChanged, so typed or keyed changes are not seen here.
     ''' Cmdset1_Click reads the spinner again.
     ''' </summary>
-    Private Sub NumericUpDown1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown1.Click
+    Private Sub NumericUpDown1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown1.Click
         RSch = NumericUpDown1.Value
     End Sub
 
-    Private Sub BtnUnitM_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUnitM.Click
+    Private Sub BtnUnitM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUnitM.Click
         VunitType = 0
         ViscoUNIT = "mPa･s"
         FrmFVM80AMain.Label1_0.Text = "mPa･s"
     End Sub
 
-    Private Sub BtnUnitP_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUnitP.Click
+    Private Sub BtnUnitP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUnitP.Click
         VunitType = 1
         ViscoUNIT = "Pa･s"
         FrmFVM80AMain.Label1_0.Text = "Pa･s"
@@ -244,7 +244,7 @@ Friend Class Welcome2012
     ''' Each type handler sets SerialPort1 as soon as it is clicked, even if the dialog is never
     ''' closed with Cmdset1. Types 0-4 use 9600 with RTS handshake, and types 5-6 use no handshake.
     ''' </summary>
-    Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.Click
+    Private Sub RadioButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.Click
         GroupBox2.Enabled = False
         GroupBox3.Enabled = False
         GroupBox4.Enabled = False
@@ -254,7 +254,7 @@ Friend Class Welcome2012
         RadioButton8.Checked = True
     End Sub
 
-    Private Sub RadioButton2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton2.Click
+    Private Sub RadioButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton2.Click
         GroupBox2.Enabled = False
         GroupBox3.Enabled = True
         GroupBox4.Enabled = False
@@ -264,7 +264,7 @@ Friend Class Welcome2012
         RadioButton8.Checked = True
     End Sub
 
-    Private Sub RadioButton3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton3.Click
+    Private Sub RadioButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton3.Click
         GroupBox2.Enabled = True
         GroupBox3.Enabled = True
         GroupBox4.Enabled = False
@@ -274,7 +274,7 @@ Friend Class Welcome2012
         RadioButton8.Checked = True
     End Sub
 
-    Private Sub RadioButton4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton4.Click
+    Private Sub RadioButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton4.Click
         GroupBox2.Enabled = False
         GroupBox3.Enabled = False
         GroupBox4.Enabled = False
@@ -284,7 +284,7 @@ Friend Class Welcome2012
         RadioButton8.Checked = True
     End Sub
 
-    Private Sub RadioButton5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton5.Click
+    Private Sub RadioButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton5.Click
         GroupBox2.Enabled = False
         GroupBox3.Enabled = False
         GroupBox4.Enabled = False
@@ -294,7 +294,7 @@ Friend Class Welcome2012
         RadioButton8.Checked = True
     End Sub
 
-    Private Sub RadioButton6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton6.Click
+    Private Sub RadioButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton6.Click
         GroupBox2.Enabled = False
         GroupBox3.Enabled = True
         GroupBox4.Enabled = True
@@ -310,7 +310,7 @@ Friend Class Welcome2012
         End If
     End Sub
 
-    Private Sub RadioButton7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton7.Click
+    Private Sub RadioButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton7.Click
         GroupBox2.Enabled = True
         GroupBox3.Enabled = True
         GroupBox4.Enabled = True
@@ -328,7 +328,7 @@ Friend Class Welcome2012
     ''' Openset is written on each click, so it changes even if the dialog is not closed with
     ''' Cmdset1.
     ''' </summary>
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.Click
+    Private Sub CheckBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.Click
         If CheckBox1.Checked = True Then
             Openset = 1
         Else
@@ -336,7 +336,7 @@ Friend Class Welcome2012
         End If
     End Sub
 
-    Private Sub NumericUpDown2_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown2.Click
+    Private Sub NumericUpDown2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown2.Click
         RsPort1 = NumericUpDown2.Text
         PortName = "COM" + NumericUpDown2.Text
     End Sub
