@@ -172,7 +172,7 @@ Partial Public Class FrmFVM80AMain
                 BUNRI()
                 num01ALL = num01
                 ' Row num01 of FVMdat holds one reading: 1 = No., 2 = time, 3 = temperature, 4 =
-                ' its unit, 5 = viscosity, 6 = its unit. It must be filled before DataGridView()
+                ' its unit, 5 = viscosity, 6 = its unit. It must be filled before AddGridRow()
                 ' is called, since the grid row is copied from it.
                 FVMdat(num01, 1) = num01
                 FVMdat(num01, 2) = BuffTime
@@ -188,7 +188,7 @@ Partial Public Class FrmFVM80AMain
 
                 LabTime.Text = BuffTime
                 ' データグリッドにタイムリー表示
-                DataGridView()
+                AddGridRow()
                 ' With ContType 3 the status line leaves out the temperature fields 3 and 4, as
                 ' the grid does.
                 If ContType = 3 Then
@@ -287,7 +287,7 @@ Partial Public Class FrmFVM80AMain
 
             LabTime.Text = BuffTime
             ' データグリッドにタイムリー表示
-            DataGridView()
+            AddGridRow()
             ' This extra wait is made only on the first run, before the timers are started.
             Timer5.Enabled = True        '###0928
             TmFlg = 1
@@ -417,7 +417,7 @@ Partial Public Class FrmFVM80AMain
                 For Each Col In If(ContType = 3, New Integer() {1, 2, 5, 6}, New Integer() {1, 2, 3, 4, 5, 6})
                     Input(FileNumber, FVMdat(num01, Col))
                 Next
-                DataGridView()
+                AddGridRow()
             Loop
             FileClose(FileNumber)
         Catch ex As Exception
@@ -427,7 +427,7 @@ Partial Public Class FrmFVM80AMain
     Public Sub mnuHelpAbout_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuHelpAbout.Click
         frmAbout.ShowDialog()
     End Sub
-    Private Sub DataGridView()
+    Private Sub AddGridRow()
         ' Only the first four cells are filled for ContType 3, matching the layout set in
         ' StartB_Click.
         If ContType = 3 Then

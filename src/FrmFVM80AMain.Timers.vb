@@ -120,7 +120,7 @@ Partial Public Class FrmFVM80AMain
                 LabTime.Text = BuffTime
                 Label8.Text = TempUNIT
 
-                DataGridView()
+                AddGridRow()
 
                 ProgressBar1.Value = num01
                 If ContType = 3 Then
@@ -163,7 +163,7 @@ Partial Public Class FrmFVM80AMain
                 LabTime.Text = BuffTime
                 Label8.Text = TempUNIT
 
-                DataGridView()
+                AddGridRow()
                 ProgressBar1.Value = num01
                 If ContType = 3 Then
                     StatusBar1_Panel2.Text = "data No. " & FVMdat(num01, 1) & "  " & FVMdat(num01, 2) & "  " & FVMdat(num01, 5) & "  " & FVMdat(num01, 6)
@@ -321,7 +321,7 @@ Partial Public Class FrmFVM80AMain
                     Label8.Text = TempUNIT
 
 
-                    DataGridView()
+                    AddGridRow()
                     ProgressBar1.Value = num01
 
                     If ContType = 3 Then
