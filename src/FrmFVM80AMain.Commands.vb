@@ -8,15 +8,8 @@ Partial Public Class FrmFVM80AMain
     ''' timers. Menus and buttons stay disabled for the whole run.
     ''' </summary>
     Private Sub StartB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StartB.Click
-        Dim FileNamea2 As String = My.Application.Info.DirectoryPath
-        Dim dataFileName As String
         StartB.Enabled = False
         MegStop = 1
-        If Microsoft.VisualBasic.Right(FileNamea2, 1) = "\" Then
-            dataFileName = datafile
-        Else
-            dataFileName = datafile
-        End If
 
         Dim strMsg As String
         mnuFileSave1.Enabled = False

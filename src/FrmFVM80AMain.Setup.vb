@@ -59,7 +59,7 @@ Partial Public Class FrmFVM80AMain
         Openset = 0
         Startset = 0
 
-        BaudRate = CInt(9600)
+        BaudRate = 9600
 
         ' These defaults are assigned before SetiRead, so any value SetiRead sets replaces them.
         ' Values it leaves alone keep the defaults above.

@@ -180,7 +180,7 @@ Partial Public Class FrmFVM80AMain
                     StatusBar1_Panel1.Text = "Save No." & RenzokuKaisu
 
                     hozon2()
-                    RenzokuKaisu += CByte(1)
+                    RenzokuKaisu += 1
                     RestarNum = 1
                     ' Continuous mode ends once batch 100 has been saved.
                     If RenzokuKaisu > 100 Then
@@ -275,7 +275,6 @@ Partial Public Class FrmFVM80AMain
                         For RowIndex = 1 To AveNum
                             HEIKINONDO = HEIKINONDO + HistoryValues(RowIndex, 1)
                         Next
-                        TemFin = 0
                         TemFin = CDec(HEIKINONDO / HEIKINSOKUKAISU2)
                         If TemFin < 10 Then
                             TemFin = Math.Round(TemFin, 2)
@@ -419,7 +418,7 @@ Partial Public Class FrmFVM80AMain
         ' Alternates the start button colour on each tick, toggling T2 between 0 and 1.
         If T2 = 0 Then
             StartB.BackColor = Color.DeepSkyBlue
-            T2 += CByte(1)
+            T2 += 1
         Else
             StartB.BackColor = Color.Yellow
             T2 = 0
@@ -497,9 +496,8 @@ Partial Public Class FrmFVM80AMain
         Dim RC As Object
 
         RC = MsgBox(Msg, MsgBoxStyle.YesNo, "Clear")
-        ' MsgBox returns 6 for Yes. Only the grid and labels are cleared; FVMdat and num01 keep
-        ' their values.
-        If RC = 6 Then        '  yes
+        ' Only the grid and labels are cleared; FVMdat and num01 keep their values.
+        If RC = vbYes Then
             DataGridView1.Rows.Clear()
             IntervalLabel.text = MYINTERVAL
             LabNumTim.text = MYSOKUKAISU

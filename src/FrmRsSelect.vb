@@ -47,8 +47,6 @@ Friend Class FrmRsSelect
         lblitumade_0.Text = ""
         lblitumade_1.Text = ""
 
-        Dim NowDrive As Byte
-
     End Sub
 
     Private Sub cmdend_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdend.Click

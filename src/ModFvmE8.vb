@@ -688,7 +688,6 @@ Module ModFvmE8
                         ' Temperature is kept as received, without Val, so any padding in chars
                         ' 10-14 stays in the text.
                         DatTemp = Mid(ComBuffer, 10, 5)
-                        DatTemp = DatTemp
                     End If
                 End If
             ' Any other ContType leaves the values and units from the previous reply in place.

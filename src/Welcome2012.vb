@@ -75,10 +75,9 @@ Friend Class Welcome2012
         RsPort1 = NumericUpDown2.Text
         ' A spinner value of 3 gives "COM3". The range is 1 to 99.
         PortName = "COM" + NumericUpDown2.Text
-        Dim i As Byte
 		If RadioButton1.Checked = True Then
 			ContType = 0
-            RsChra = "*" & Chr(13)
+            RsChra = "*" & vbCr
             FrmFVM80AMain.LabTYPE.Text = "FVM80A"
             ' Units are forced to mPa·s for this type, overriding a Pa·s choice.
             BtnUnitM.Checked = True
@@ -92,7 +91,7 @@ Friend Class Welcome2012
             FrmFVM80AMain.Label8.Visible = True
 		ElseIf RadioButton2.Checked = True Then 
 			ContType = 1
-            RsChra = "1" & Chr(13)
+            RsChra = "1" & vbCr
             FrmFVM80AMain.LabTYPE.Text = "FVM80A-EX1"
             NewdateFile = "FVM" & Mid(KeisokuDate, 1, 4) & Mid(KeisokuDate, 6, 2) & Mid(KeisokuDate, 9, 2)
             datafile = NewdateFile & ".csv"
@@ -108,25 +107,25 @@ Friend Class Welcome2012
             ContType = 2
             RSch = NumericUpDown1.Value
             ' Channel 3 shows "FVM80A-EX8 3CH".
-            FrmFVM80AMain.LabTYPE.Text = "FVM80A-EX8" & " " & RSch & "CH"
+            FrmFVM80AMain.LabTYPE.Text = "FVM80A-EX8 " & RSch & "CH"
             ' Each of channels 1 to 8 gets its own command here.
             Select Case RSch
                 Case 1
-                    RsChra = "1" & Chr(13)
+                    RsChra = "1" & vbCr
                 Case 2
-                    RsChra = "2" & Chr(13)
+                    RsChra = "2" & vbCr
                 Case 3
-                    RsChra = "3" & Chr(13)
+                    RsChra = "3" & vbCr
                 Case 4
-                    RsChra = "4" & Chr(13)
+                    RsChra = "4" & vbCr
                 Case 5
-                    RsChra = "5" & Chr(13)
+                    RsChra = "5" & vbCr
                 Case 6
-                    RsChra = "6" & Chr(13)
+                    RsChra = "6" & vbCr
                 Case 7
-                    RsChra = "7" & Chr(13)
+                    RsChra = "7" & vbCr
                 Case 8
-                    RsChra = "8" & Chr(13)
+                    RsChra = "8" & vbCr
             End Select
             NewdateFile = "FVM" & Mid(KeisokuDate, 1, 4) & Mid(KeisokuDate, 6, 2) & Mid(KeisokuDate, 9, 2)
             datafile = NewdateFile & ".csv"
@@ -135,7 +134,7 @@ Friend Class Welcome2012
             FrmFVM80AMain.Label8.Visible = True
         ElseIf RadioButton4.Checked = True Then
             ContType = 3
-            RsChra = "*" & Chr(13)
+            RsChra = "*" & vbCr
             FrmFVM80AMain.LabTYPE.Text = "VM10"
             BtnUnitM.Checked = True
             ' VM10 files use the "(VM10)" prefix, VM100/200 files use "VM", and the other types
@@ -148,7 +147,7 @@ Friend Class Welcome2012
             FrmFVM80AMain.Label8.Visible = False
         ElseIf RadioButton5.Checked = True Then
             ContType = 4
-            RsChra = "*" & Chr(13)
+            RsChra = "*" & vbCr
             FrmFVM80AMain.LabTYPE.Text = "VM100,200"
             BtnUnitM.Checked = True
             NewdateFile = "VM" & Mid(KeisokuDate, 1, 4) & Mid(KeisokuDate, 6, 2) & Mid(KeisokuDate, 9, 2)
@@ -159,15 +158,15 @@ Friend Class Welcome2012
         ElseIf RadioButton6.Checked = True Then
             ContType = 5
             RSch = NumericUpDown1.Value
-            FrmFVM80AMain.LabTYPE.Text = "FEM-1000V" & " "
+            FrmFVM80AMain.LabTYPE.Text = "FEM-1000V "
             ' Channels below 10 are zero-padded to two digits. Channel 3 gives "*03Md" plus CR, 12
             ' gives "*12Md" plus CR, and 0 gives "*00Md" plus CR.
             If RSch <= 9 Then
-                RsChra = "*" & "0" & RSch & "Md" & Chr(13)
+                RsChra = "*0" & RSch & "Md" & vbCr
             Else
-                RsChra = "*" & RSch & "Md" & Chr(13)
+                RsChra = "*" & RSch & "Md" & vbCr
             End If
-            NewdateFile = "FVM" & Mid(KeisokuDate, 1, 4) & Mid(KeisokuDate, 6, 2) & Mid(KeisokuDate, 9, 2) & ""
+            NewdateFile = "FVM" & Mid(KeisokuDate, 1, 4) & Mid(KeisokuDate, 6, 2) & Mid(KeisokuDate, 9, 2)
             datafile = NewdateFile & ".csv"
             Rensavefile = NewdateFile
             FrmFVM80AMain.LabTemp.Visible = True
@@ -184,11 +183,11 @@ Friend Class Welcome2012
             RSch = NumericUpDown1.Value
             FrmFVM80AMain.LabTYPE.Text = "FVM70A " & RSch & "CH"
             If RSch <= 9 Then
-                RsChra = "*" & "0" & RSch & "Md" & Chr(13)
+                RsChra = "*0" & RSch & "Md" & vbCr
             Else
-                RsChra = "*" & RSch & "Md" & Chr(13)
+                RsChra = "*" & RSch & "Md" & vbCr
             End If
-            NewdateFile = "FVM" & Mid(KeisokuDate, 1, 4) & Mid(KeisokuDate, 6, 2) & Mid(KeisokuDate, 9, 2) & ""
+            NewdateFile = "FVM" & Mid(KeisokuDate, 1, 4) & Mid(KeisokuDate, 6, 2) & Mid(KeisokuDate, 9, 2)
             datafile = NewdateFile & ".csv"
             Rensavefile = NewdateFile
             FrmFVM80AMain.LabTemp.Visible = True
