@@ -1,7 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports System.Threading.Thread
-Imports VB = Microsoft.VisualBasic
 Partial Public Class FrmFVM80AMain
     Inherits System.Windows.Forms.Form
 

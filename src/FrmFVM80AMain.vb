@@ -1,10 +1,3 @@
-Imports System
-Imports System.Threading
-Imports VB = Microsoft.VisualBasic
-Imports System.IO.Ports
-Imports Microsoft.VisualBasic.Compatibility
-Imports System.Drawing.Printing
-
 Partial Public Class FrmFVM80AMain
     Inherits System.Windows.Forms.Form
 
@@ -14,10 +7,6 @@ Partial Public Class FrmFVM80AMain
     '**************************************************************************************************
 
     '共通、モード、レンジ、測定単位、温度単位、積分時間、小数点位置
-    ''' <summary>
-    ''' Assigning a new object to a WithEvents field moves its Handles-clause handlers from the old
-    ''' object to the new one.
-    ''' </summary>
     Public WithEvents Label8 As System.Windows.Forms.Label
 
     Public WithEvents LabTemp As System.Windows.Forms.Label

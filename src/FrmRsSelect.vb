@@ -1,10 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports VB = Microsoft.VisualBasic
-Imports Microsoft.VisualBasic.Compatibility
-Imports System
-Imports System.Windows.Forms
 Friend Class FrmRsSelect
     Inherits System.Windows.Forms.Form
     Private Sub FrmRsSelect_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load

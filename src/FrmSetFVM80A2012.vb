@@ -1,6 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports VB = Microsoft.VisualBasic
 Imports System.IO.Ports
 
 Friend Class FrmSetFVM80A2012

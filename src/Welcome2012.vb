@@ -1,8 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports System.Array
-Imports Microsoft.VisualBasic.Compatibility
 Friend Class Welcome2012
 	 Inherits System.Windows.Forms.Form
 	
