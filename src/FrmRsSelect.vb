@@ -127,15 +127,15 @@ Friend Class FrmRsSelect
 
     Private Sub cmdtimemade_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdtimemade.Click
 
-        Dim ondosoku As Date
+        Dim StartTime As Date
 
 
-        ondosoku = Date.Now
+        StartTime = Date.Now
 
-        Dim dd10 As Single
-        Dim dd11 As Date
+        Dim SpanSeconds As Single
+        Dim EndTime As Date
 
-        Dim dd20 As Single
+        Dim SpanMinutes As Single
 
         '開始時間をセット
 
@@ -144,38 +144,38 @@ Friend Class FrmRsSelect
             lblitumade(0).Text = Now
             ' The first reading is taken at the start, so the end is interval × (count − 1) later;
             ' for example, 2 s × (10 − 1) = 18 s.
-            dd10 = (txtvmtime.Value * (txtvmnum.Value - 1))
+            SpanSeconds = (txtvmtime.Value * (txtvmnum.Value - 1))
 
-            dd11 = ondosoku.AddSeconds(dd10)
-            lblitumade(1).Text = dd11
+            EndTime = StartTime.AddSeconds(SpanSeconds)
+            lblitumade(1).Text = EndTime
         ElseIf optsoku_1.Checked = True Then
             lblitumade(0).Text = Now
-            dd10 = (txtvmtime.Value * (txtvmnum.Value - 1))
+            SpanSeconds = (txtvmtime.Value * (txtvmnum.Value - 1))
 
-            dd11 = ondosoku.AddSeconds(dd10)
-            lblitumade(1).Text = dd11
+            EndTime = StartTime.AddSeconds(SpanSeconds)
+            lblitumade(1).Text = EndTime
         ElseIf optsoku_2.Checked = True Then
             lblitumade(0).Text = Now
-            dd10 = (txtvmtime.Value * (txtvmnum.Value - 1))
+            SpanSeconds = (txtvmtime.Value * (txtvmnum.Value - 1))
 
-            dd11 = ondosoku.AddSeconds(dd10)
-            lblitumade(1).Text = dd11
+            EndTime = StartTime.AddSeconds(SpanSeconds)
+            lblitumade(1).Text = EndTime
         ElseIf optsoku_3.Checked = True Then
             lblitumade(0).Text = Now
 
             ' The minutes modes use the same count, added as minutes; for example, 5 min × (10 −
             ' 1) = 45 min.
-            dd20 = (txtvmtime.Value * (txtvmnum.Value - 1))
+            SpanMinutes = (txtvmtime.Value * (txtvmnum.Value - 1))
 
-            dd11 = ondosoku.AddMinutes(dd20)
-            lblitumade(1).Text = dd11
+            EndTime = StartTime.AddMinutes(SpanMinutes)
+            lblitumade(1).Text = EndTime
         ElseIf optsoku_4.Checked = True Then
             lblitumade(0).Text = Now
 
-            dd20 = (txtvmtime.Value * (txtvmnum.Value - 1))
+            SpanMinutes = (txtvmtime.Value * (txtvmnum.Value - 1))
 
-            dd11 = ondosoku.AddMinutes(dd20)
-            lblitumade(1).Text = dd11
+            EndTime = StartTime.AddMinutes(SpanMinutes)
+            lblitumade(1).Text = EndTime
         End If
 
     End Sub
