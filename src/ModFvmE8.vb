@@ -307,7 +307,7 @@ Module ModFvmE8
 
         Dim afile, Pas, savefile As String
         Dim Fno As Short
-        Const vmvm = "FVMSDATA"
+        Const AutoSaveName = "FVMSDATA"
 
 
         Pas = Application.UserAppDataPath
@@ -315,9 +315,9 @@ Module ModFvmE8
         ' UserAppDataPath may or may not end in a backslash; either way the file is FVMSDATA.csv
         ' in that folder.
         If Right(Pas, 1) = "\" Then
-            savefile = Pas & vmvm & ".csv"
+            savefile = Pas & AutoSaveName & ".csv"
         Else
-            savefile = Pas & "\" & vmvm & ".csv"
+            savefile = Pas & "\" & AutoSaveName & ".csv"
 
         End If
         ' FLen is a Byte, so a path over 255 characters overflows here. Stripping four characters
