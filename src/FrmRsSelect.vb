@@ -180,11 +180,13 @@ Friend Class FrmRsSelect
 
     End Sub
 
-    Private Sub UpDownAve_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpDownAve.Click, UpDownAve.Validated
+    Private Sub UpDownAve_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpDownAve.ValueChanged
 
 
-        ' Moving average needs at least ten times the average number of readings, so the count is
-        ' raised before its Minimum is raised; for example, an average of 3 needs 30 readings.
+        ' Moving average needs at least ten times the average number of readings, so in its two
+        ' modes the count is raised before its Minimum is raised; for example, an average of 3
+        ' needs 30 readings. The other modes keep their count.
+        If optsoku_1.Checked = False And optsoku_4.Checked = False Then Exit Sub
         If txtvmnum.Value <= UpDownAve.Value * 10 Then
             txtvmnum.Value = UpDownAve.Value * 10
         End If

@@ -84,6 +84,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub MeasurementConditionDialogCloseSetsMethodAndInterval()
+        Dim Shown As Decimal
         OnUiThread(Sub()
                        ShowMain()
                        OnDialogs(Sub(D)
@@ -101,6 +102,21 @@ Public Class StartTests
                        Assert.Equal("30", Main.LabNumTim.Text)
                        Assert.Equal("Minute time", Main.Labhouhou.Text)
                        Assert.Equal(5 * 60000, Main.Timer1.Interval)
+                       ' Second time keeps a count under ten averages and opens again showing it.
+                       OnDialogs(Sub(D)
+                                     Dim R = CType(D, FrmRsSelect)
+                                     R.optsoku_0.Checked = True
+                                     R.txtvmnum.Value = 5
+                                     R.cmdend.PerformClick()
+                                 End Sub)
+                       Main.mnuInterval.PerformClick()
+                       OnDialogs(Sub(D)
+                                     Shown = CType(D, FrmRsSelect).txtvmnum.Value
+                                     D.Close()
+                                 End Sub)
+                       Main.mnuInterval.PerformClick()
+                       Assert.Equal(5D, Shown)
+                       Assert.Equal("5", Main.LabNumTim.Text)
                    End Sub)
     End Sub
 
@@ -118,8 +134,8 @@ Public Class StartTests
                                          R.UpDownAve.Text = "15"
                                          R.cmdend.Focus()
                                      Else
-                                         R.UpDownAve.Value = 15
-                                         ClickOn(R.UpDownAve)
+                                         R.UpDownAve.Value = 14
+                                         R.UpDownAve.UpButton()
                                      End If
                                      R.cmdend.PerformClick()
                                  End Sub)
