@@ -9,8 +9,6 @@ Friend Class FrmRsSelect
 
         UpDownAve.Value = ModFvmE8.AveNum
 
-        txtvmnum.Value = ModFvmE8.MYSOKUKAISU
-
         ' The box throws if the loaded interval lies outside its range, so Minimum is lowered
         ' before Value is set: 2–60 in seconds mode, 1–60 in minutes mode.
         If ModFvmE8.ComInterval = 0 Then
@@ -38,6 +36,10 @@ Friend Class FrmRsSelect
             Case 4
                 optsoku_4.Checked = True
         End Select
+
+        ' The count is set after the mode, whose handler leaves the Minimum of the stored mode;
+        ' the one left by a mode chosen and not stored would refuse it.
+        txtvmnum.Value = ModFvmE8.MYSOKUKAISU
 
         ' The estimate labels stay empty until Cal is pressed.
         lblitumade_0.Text = ""

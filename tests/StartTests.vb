@@ -102,12 +102,18 @@ Public Class StartTests
                        Assert.Equal("30", Main.LabNumTim.Text)
                        Assert.Equal("Minute time", Main.Labhouhou.Text)
                        Assert.Equal(5 * 60000, Main.Timer1.Interval)
-                       ' Second time keeps a count under ten averages and opens again showing it.
+                       ' Second time keeps a count under ten averages and opens again showing it, also after a
+                       ' moving average mode was chosen and the dialog closed without storing it.
                        OnDialogs(Sub(D)
                                      Dim R = CType(D, FrmRsSelect)
                                      R.optsoku_0.Checked = True
                                      R.txtvmnum.Value = 5
                                      R.cmdend.PerformClick()
+                                 End Sub)
+                       Main.mnuInterval.PerformClick()
+                       OnDialogs(Sub(D)
+                                     CType(D, FrmRsSelect).optsoku_1.Checked = True
+                                     D.Close()
                                  End Sub)
                        Main.mnuInterval.PerformClick()
                        OnDialogs(Sub(D)
